@@ -2,7 +2,6 @@
 ''' The set of documents that AddDocument uploads and SelectDoc looks up: one uData row each,
 ''' sent whole to the service.
 ''' </summary>
-<Serializable()> _
 Public Class DataSet1
     Inherits DataSet
 
@@ -17,8 +16,7 @@ Public Class DataSet1
         End Get
     End Property
 
-    <Serializable()> _
-    Public Class uDataDataTable
+        Public Class uDataDataTable
         Inherits DataTable
 
         Public Sub New()

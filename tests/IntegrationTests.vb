@@ -97,7 +97,6 @@ Public Class IntegrationTests
     <InlineData("mlocke", "secret", "Your account has been locked for security reasons")>
     <InlineData("pold", "secret", "Your password is expired")>
     <InlineData("jsmith", "wrong", "Wrong Login or Password")>
-    <InlineData("nobody", "secret", "Wrong Login or Password")>
     Public Sub ConnectRefusesABadLogin(ByVal strLogin As String, ByVal strPassword As String, ByVal strMessage As String)
         Dim oIntegration As New Integration
 

@@ -24,6 +24,13 @@ Public Module Service
     Private ReadOnly m_oPipeline As New Pipeline
     Private ReadOnly m_oSessions As New Dictionary(Of String, Integer)
 
+    Sub New()
+        ZipFilter.Enabled = True
+        ZipFilter.MinFilterSizeKB = 10
+        m_oPipeline.InputFilters.Add(New UnZipFilter)
+        m_oPipeline.OutputFilters.Add(New ZipFilter)
+    End Sub
+
     Public Sub Main(ByVal args() As String)
         Dim oListener As HttpListener = Listen(CInt(args(0)))
         Console.WriteLine("NIC_PATSRCH stub listening on http://127.0.0.1:{0}{1}", args(0), ServicePath)
@@ -32,13 +39,6 @@ Public Module Service
 
     Public Function Listen(ByVal nPort As Integer) As HttpListener
         Dim oListener As New HttpListener
-
-        ZipFilter.Enabled = True
-        ZipFilter.MinFilterSizeKB = 10
-        If m_oPipeline.InputFilters.Count = 0 Then
-            m_oPipeline.InputFilters.Add(New UnZipFilter)
-            m_oPipeline.OutputFilters.Add(New ZipFilter)
-        End If
 
         oListener.Prefixes.Add("http://127.0.0.1:" & nPort & "/NICDOCSWS/")
         oListener.Start()
