@@ -22,7 +22,7 @@ Public Module Service
     Private Const EmptyEnvelope As String = "<soap:Envelope xmlns:soap=""" & SoapEnvelope.SoapNamespace & """ xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"" xmlns:xsd=""http://www.w3.org/2001/XMLSchema""><soap:Body /></soap:Envelope>"
 
     Private ReadOnly m_oPipeline As New Pipeline
-    Private ReadOnly m_oSessions As New Dictionary(Of String, Integer)
+    Private ReadOnly m_oSessions As New HashSet(Of String)
 
     Sub New()
         ZipFilter.Enabled = True
@@ -83,9 +83,9 @@ Public Module Service
             oRequest.Load(oBuffer)
             m_oPipeline.ProcessInputMessage(oRequest)
 
-            Dim oCall As XmlElement = oRequest.Body.FirstChild
-            strOperation = oCall.LocalName
-            Console.WriteLine("{0}: {1} bytes received, {2} after filters", strOperation, oBuffer.Length, Encoding.UTF8.GetByteCount(oRequest.OuterXml))
+            Dim strRequest As String = oRequest.OuterXml
+            strOperation = oRequest.Body.FirstChild.LocalName
+            Console.WriteLine("{0}: {1} bytes received, {2} after filters", strOperation, oBuffer.Length, Encoding.UTF8.GetByteCount(strRequest))
 
             Dim oMethod As MethodInfo = GetType(CyneTec.net.dortavex.www.NIC_PATSRCH).GetMethod(strOperation)
             Dim oHandler As MethodInfo = GetType(Operations).GetMethod(strOperation, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
@@ -94,12 +94,12 @@ Public Module Service
             End If
 
             Dim oCookie As Cookie = oContext.Request.Cookies(SessionCookie)
-            If strOperation <> "Authenticate" AndAlso (oCookie Is Nothing OrElse Not m_oSessions.ContainsKey(oCookie.Value)) Then
+            If strOperation <> "Authenticate" AndAlso (oCookie Is Nothing OrElse Not m_oSessions.Contains(oCookie.Value)) Then
                 Throw New UnauthorizedAccessException("No valid session: call Authenticate first")
             End If
 
             Dim aSerializers() As XmlSerializer = Serializers(oMethod)
-            Dim oReader As XmlReader = XmlReader.Create(New StringReader(oRequest.OuterXml))
+            Dim oReader As XmlReader = XmlReader.Create(New StringReader(strRequest))
             oReader.ReadToDescendant(strOperation, ServiceNamespace)
             Dim aArguments() As Object = aSerializers(0).Deserialize(oReader)
             Dim oResult As Object
@@ -111,7 +111,7 @@ Public Module Service
 
             If strOperation = "Authenticate" AndAlso Convert.ToInt32(oResult(0)) > 0 Then
                 oCookie = New Cookie(SessionCookie, Guid.NewGuid().ToString("N"), "/")
-                m_oSessions.Add(oCookie.Value, Convert.ToInt32(oResult(0)))
+                m_oSessions.Add(oCookie.Value)
                 oContext.Response.AppendCookie(oCookie)
             End If
 
