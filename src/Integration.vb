@@ -371,22 +371,24 @@ Public Class Integration
         Encounters = ConvertToVariant(oDataSet.ProgressNote, EncountersFields)
     End Sub
 
-    Public Sub LockEncounter(ByVal lUserID As Integer, ByVal szTableName As String, ByVal nRecordID As Integer, ByVal lPatient As Integer, ByVal lEnterprise As Integer, ByVal lOffice As Integer)
+    Public Function LockEncounter(ByVal lUserID As Integer, ByVal szTableName As String, ByVal nRecordID As Integer, ByVal lPatient As Integer, ByVal lEnterprise As Integer, ByVal lOffice As Integer) As Boolean
         Dim bRes As Boolean
         If IsNothing(m_oNGService) Then
             Throw (New SystemException("Not connected to Nightingale Web services"))
         End If
 
         bRes = m_oNGService.wmLockEncounter(lUserID, szTableName, nRecordID, lPatient, lEnterprise, lOffice)
-    End Sub
-    Public Sub UnLockEncounter(ByVal lUserID As Integer, ByVal szTableName As String, ByVal nRecordID As Integer)
+        Return (bRes)
+    End Function
+    Public Function UnLockEncounter(ByVal lUserID As Integer, ByVal szTableName As String, ByVal nRecordID As Integer) As Boolean
         Dim bRes As Boolean
         If IsNothing(m_oNGService) Then
             Throw (New SystemException("Not connected to Nightingale Web services"))
         End If
 
         bRes = m_oNGService.wmUnLockEncounter(lUserID, szTableName, nRecordID)
-    End Sub
+        Return (bRes)
+    End Function
     Public Function AddDocument(ByRef Document As NG_Document) As Boolean
 
         If IsNothing(m_oNGService) Then

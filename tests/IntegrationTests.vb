@@ -2,7 +2,6 @@ Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
-Imports CyneTec.net.dortavex.www
 Imports Xunit
 
 ''' <summary>
@@ -218,15 +217,13 @@ Public Class IntegrationTests
     <Fact>
     Public Sub LockedRecordsWaitForTheirUsersUnlock()
         Dim oIntegration As Integration = Connected()
-        Dim oOther As New NIC_PATSRCH
-        oOther.Url = m_oStub.URL
-        oOther.CookieContainer = New CookieContainer
-        oOther.Authenticate("agreen", "green")
+        Dim oOther As Integration = Connected("agreen", "green")
 
-        oIntegration.LockEncounter(oIntegration.UserID, "ProgressNote", 7, 101, 100, 10)
-        Assert.False(oOther.wmLockEncounter(4, "ProgressNote", 7, 101, 100, 10))
-        oIntegration.UnLockEncounter(oIntegration.UserID, "ProgressNote", 7)
-        Assert.True(oOther.wmLockEncounter(4, "ProgressNote", 7, 101, 100, 10))
+        Assert.True(oIntegration.LockEncounter(oIntegration.UserID, "ProgressNote", 7, 101, 100, 10))
+        Assert.False(oOther.LockEncounter(oOther.UserID, "ProgressNote", 7, 101, 100, 10))
+        Assert.False(oOther.UnLockEncounter(oOther.UserID, "ProgressNote", 7))
+        Assert.True(oIntegration.UnLockEncounter(oIntegration.UserID, "ProgressNote", 7))
+        Assert.True(oOther.LockEncounter(oOther.UserID, "ProgressNote", 7, 101, 100, 10))
     End Sub
 
     <Fact>
