@@ -32,11 +32,12 @@ Public Class Integration
     Public Sub Connect(ByVal UserName As String, ByVal Password As String, Optional ByVal URL As String = "")
         Dim oCookieContainer As CookieContainer
         Dim aUserInfo() As Object
-        Dim oEx As SoapException
+        Dim oEx As Exception
 
         ' Each Connect builds a new proxy and cookie container, so nothing from an earlier
         ' session's cookies is reused.
         If Not IsNothing(m_oNGService) Then
+            m_oNGService.Dispose()
             m_oNGService = Nothing
         End If
         m_oNGService = New net.dortavex.www.NIC_PATSRCHWse
@@ -66,6 +67,8 @@ Public Class Integration
         Try
             aUserInfo = m_oNGService.Authenticate(UserName, Password)
         Catch oEx
+            m_oNGService.Dispose()
+            m_oNGService = Nothing
             Throw (oEx)
         End Try
 
