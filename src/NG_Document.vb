@@ -148,9 +148,12 @@ Public Class NG_Document
         ' FileMode.Open throws if the file does not exist. FileShare.Read lets other readers open
         ' the file but blocks writers while it loads.
         Dim as_fs As System.IO.FileStream = New System.IO.FileStream(FilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read)
-        m_bBuffer = System.Array.CreateInstance(GetType(Byte), as_fs.Length)
-        as_fs.Read(m_bBuffer, 0, CInt(as_fs.Length))
-        as_fs.Close()
+        Try
+            m_bBuffer = System.Array.CreateInstance(GetType(Byte), as_fs.Length)
+            as_fs.Read(m_bBuffer, 0, CInt(as_fs.Length))
+        Finally
+            as_fs.Close()
+        End Try
         as_fs = Nothing
     End Sub
 
