@@ -1,8 +1,6 @@
 Option Explicit On
 Imports System
 Imports System.Net
-Imports System.ComponentModel
-Imports System.Web.Services.Protocols
 Imports WebServiceZipFilter
 
 ''' <summary>
@@ -30,7 +28,6 @@ Public Class Integration
     Private m_intTimeout As Integer = 60
 
     Public Sub Connect(ByVal UserName As String, ByVal Password As String, Optional ByVal URL As String = "")
-        Dim oCookieContainer As CookieContainer
         Dim aUserInfo() As Object
         Dim oEx As Exception
 
@@ -48,8 +45,7 @@ Public Class Integration
         End If
         ' Without a cookie container the proxy drops any session cookie set by Authenticate, and
         ' later calls would not carry it.
-        oCookieContainer = New CookieContainer
-        m_oNGService.CookieContainer = oCookieContainer
+        m_oNGService.CookieContainer = New CookieContainer
 
         ' Enable compression
         ZipFilter.Enabled = True
@@ -375,22 +371,18 @@ Public Class Integration
     End Sub
 
     Public Function LockEncounter(ByVal lUserID As Integer, ByVal szTableName As String, ByVal nRecordID As Integer, ByVal lPatient As Integer, ByVal lEnterprise As Integer, ByVal lOffice As Integer) As Boolean
-        Dim bRes As Boolean
         If IsNothing(m_oNGService) Then
             Throw (New SystemException("Not connected to Nightingale Web services"))
         End If
 
-        bRes = m_oNGService.wmLockEncounter(lUserID, szTableName, nRecordID, lPatient, lEnterprise, lOffice)
-        Return (bRes)
+        Return m_oNGService.wmLockEncounter(lUserID, szTableName, nRecordID, lPatient, lEnterprise, lOffice)
     End Function
     Public Function UnLockEncounter(ByVal lUserID As Integer, ByVal szTableName As String, ByVal nRecordID As Integer) As Boolean
-        Dim bRes As Boolean
         If IsNothing(m_oNGService) Then
             Throw (New SystemException("Not connected to Nightingale Web services"))
         End If
 
-        bRes = m_oNGService.wmUnLockEncounter(lUserID, szTableName, nRecordID)
-        Return (bRes)
+        Return m_oNGService.wmUnLockEncounter(lUserID, szTableName, nRecordID)
     End Function
     Public Function AddDocument(ByRef Document As NG_Document) As Boolean
 
@@ -408,16 +400,15 @@ Public Class Integration
         End If
 
         Dim oDS As DataSet1
-        Dim dtReceivedDate As Date = Document.ReceivedDate
 
         oDS = New DataSet1
-        ' Office and enterprise IDs come from the session, not from Document. The received date is
-        ' passed twice, once directly and once through dtReceivedDate.
+        ' Office and enterprise IDs come from the session, not from Document. The received date
+        ' fills both ReceivedDate and DocumentDate.
         oDS.uData.AdduDataRow(Document.PatientID, _
                               "", Document.DocumentName, Document.DocumentNotes, Document.CategoryID, Document.DocumentTypeID, "", _
                               Document.Sender, Document.SenderID, Document.ReceivedDate, m_intOfficeID, m_intEnterpriseID, Document.UserID, _
                               Document.PhysicianID, Document.DataLength, Document.Data, 0, 0, Document.SignOff, Document.Abnormal, _
-                              m_strUserName, Date.Now, dtReceivedDate, Document.EncounterID, Document.ChangeEncDate, _
+                              m_strUserName, Date.Now, Document.ReceivedDate, Document.EncounterID, Document.ChangeEncDate, _
                                TimeZone.CurrentTimeZone.GetUtcOffset(Date.Now).Ticks)
         Return m_oNGService.UploadDocument(oDS)
 
@@ -425,7 +416,6 @@ Public Class Integration
 
     Public Function SelectDoc(ByRef Document As NG_Document) As Boolean
         Dim oDS As DataSet1
-        Dim bData() As Byte
 
         If IsNothing(m_oNGService) Then
             Throw (New SystemException("Not connected to Nightingale Web services"))
@@ -443,7 +433,7 @@ Public Class Integration
         oDS.uData.AdduDataRow(Document.PatientID, _
                               "", Document.DocumentName, "", Document.CategoryID, Document.DocumentTypeID, "", _
                               "", 0, Document.ReceivedDate, 0, 0, Document.UserID, _
-                              0, 0L, bData, 0, 0, False, False, _
+                              0, 0L, Nothing, 0, 0, False, False, _
                               "", Date.Now, Date.Now, 0, False, _
                                TimeZone.CurrentTimeZone.GetUtcOffset(Date.Now).Ticks)
         Return m_oNGService.SelectDoc(oDS)
@@ -464,29 +454,21 @@ Public Class Integration
             Throw (New SystemException("Not connected to Nightingale Web services"))
         End If
 
-        Dim aTime As TimeSpan
         Dim Minutes As Integer
-        Dim oTZ As TimeZone
-        Dim bRes As Boolean
 
-        oTZ = TimeZone.CurrentTimeZone
-        aTime = oTZ.GetUtcOffset(Date.Now)
         ' The offset goes to the server as whole minutes in text. For example, UTC+5:30 sends
         ' "330" and UTC-8 sends "-480".
-        Minutes = CInt(oTZ.GetUtcOffset(Date.Now).TotalMinutes)
+        Minutes = CInt(TimeZone.CurrentTimeZone.GetUtcOffset(Date.Now).TotalMinutes)
         ' UserID is the ID stored by the last successful Connect, not szUserName.
-        bRes = m_oNGService.wmSetTimeOffset(UserID, szUserName, Minutes.ToString)
-        Return (bRes)
+        Return m_oNGService.wmSetTimeOffset(UserID, szUserName, Minutes.ToString)
     End Function
 
     ''' <summary>
     ''' oFields is replaced with a string array of column names, whatever the caller passed in.
     ''' </summary>
     Private Function ConvertToVariant(ByRef oTable As DataTable, ByRef oFields As Object) As Object
-        Dim oColumn As DataColumn
         Dim i, j As Integer
         Dim vRes As Object
-        Dim szColumnName As String
         Dim oRow As DataRow
 
         ' Option Strict is not set, so the indexed writes into oFields and vRes are late-bound.
