@@ -147,14 +147,13 @@ Public Class NG_Document
     Public Sub SetFile(ByVal FilePath As String)
         ' FileMode.Open throws if the file does not exist. FileShare.Read lets other readers open
         ' the file but blocks writers while it loads.
-        Dim as_fs As System.IO.FileStream = New System.IO.FileStream(FilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read)
+        Dim oFileStream As System.IO.FileStream = New System.IO.FileStream(FilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read)
         Try
-            m_bBuffer = System.Array.CreateInstance(GetType(Byte), as_fs.Length)
-            as_fs.Read(m_bBuffer, 0, CInt(as_fs.Length))
+            m_bBuffer = System.Array.CreateInstance(GetType(Byte), oFileStream.Length)
+            oFileStream.Read(m_bBuffer, 0, CInt(oFileStream.Length))
         Finally
-            as_fs.Close()
+            oFileStream.Close()
         End Try
-        as_fs = Nothing
     End Sub
 
 	''' <summary>
