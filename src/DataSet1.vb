@@ -16,7 +16,7 @@ Public Class DataSet1
         End Get
     End Property
 
-        Public Class uDataDataTable
+    Public Class uDataDataTable
         Inherits DataTable
 
         Public Sub New()

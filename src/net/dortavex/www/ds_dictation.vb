@@ -3,7 +3,7 @@ Namespace net.dortavex.www
     ''' <summary>
     ''' The encounters the service keeps, as the wm* calls return them: one ProgressNote row each.
     ''' </summary>
-        Public Class ds_dictation
+    Public Class ds_dictation
         Inherits System.Data.DataSet
 
         Public Sub New()
